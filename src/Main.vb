@@ -76,6 +76,8 @@ Public Class Main
       SAVED = True
     Catch ex As Exception
       MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK)
+      ' Given up, so the Close below, made inside FormClosing, does not call save again.
+      SAVED = True
       Me.Close()
     End Try
   End Sub
